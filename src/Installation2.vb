@@ -1,0 +1,99 @@
+Imports System.IO
+
+Public Class Installation2
+
+    Private Delegate Sub AppendOutputTextDelegate(ByVal [text] As String)
+    Private WithEvents MyProcess As Process
+    Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+        ' Script folder is a fixed path under the debugger, else the media folder beside the
+        ' executable.
+        Dim currentDirectory = Path.GetDirectoryName(Application.ExecutablePath)
+        If Debugger.IsAttached Then
+            currentDirectory = "D:\Published\installpackage"
+        Else
+
+            currentDirectory = currentDirectory & "\media"
+            MsgBox(currentDirectory)
+
+        End If
+
+        Dim serviceName = "MSSQL$SQLEXPRESS"
+        Console.WriteLine("Service: " + serviceName)
+        Dim status As String
+        Dim controller As ServiceProcess.ServiceController = New ServiceProcess.ServiceController(serviceName)
+        Try
+
+            ' Status throws when the service is not installed; End then stops the whole program.
+            status = controller.Status.ToString()
+        Catch ex As Exception
+            End
+        End Try
+        ' Compares the status name, so any state but Running, including StartPending, aborts
+        ' setup.
+        If Not status.Equals("Running") Then
+
+
+            MsgBox("ERROR: Microsoft SQL Server was not installed correctly.  Please restart the installer.")
+            Me.Close()
+            Application.Exit()
+            Return
+        End If
+
+        Dim DBExists = False
+        Dim conn As New SqlClient.SqlConnection("Server=localhost\SQLEXPRESS;Database=EasyPOS;UID=sa;PWD=YOUR_PASSWORD;")
+        conn.Open()
+        Dim myCommand As New SqlClient.SqlCommand("select * from Inventory", conn)
+        Dim myReader = myCommand.ExecuteReader
+        ' One Inventory row counts as an existing database; an empty table does not.
+        While myReader.Read()
+            DBExists = True
+        End While
+        myReader.Close()
+        conn.Close()
+
+        If DBExists Then
+            Dim answer As MsgBoxResult = MsgBox("Warning: POSitron master database already exists!" & vbCrLf & "Overwriting will remove ALL data." & vbCrLf & vbCrLf & "Do you wish to overwrite this database?", MsgBoxStyle.YesNo, "Database Detected.")
+            ' Yes clears the flag so the setup script below runs.
+            If answer = MsgBoxResult.Yes Then
+                DBExists = False
+                conn = New SqlClient.SqlConnection("Server=localhost\SQLEXPRESS;Database=EasyPOS;UID=sa;PWD=YOUR_PASSWORD;")
+                conn.Open()
+                myCommand = New SqlClient.SqlCommand("select * from Inventory", conn)
+                myReader = myCommand.ExecuteReader
+            Else
+                DBExists = True
+            End If
+        End If
+
+        If Not DBExists Then
+            Dim waitDialog As New wait
+            Dim installProcess As Process = Nothing
+            Dim myProcessInfo = New ProcessStartInfo(currentDirectory & "\install2.bat")
+            myProcessInfo.Verb = "runas"
+            myProcessInfo.WindowStyle = ProcessWindowStyle.Hidden
+            myProcessInfo.UseShellExecute = False
+            myProcessInfo.CreateNoWindow = True
+            myProcessInfo.RedirectStandardInput = True
+            myProcessInfo.RedirectStandardOutput = True
+            myProcessInfo.RedirectStandardError = True
+            installProcess = Process.Start(myProcessInfo)
+            waitDialog.Show()
+            ' Blocks this method until the batch file exits; the wait dialog stays open meanwhile.
+            installProcess.WaitForExit()
+            waitDialog.Dispose()
+        End If
+
+        'makes sure form3 bounds set to form bounds
+        oForm3 = New AfterInstall()
+        ' Copies this form's bounds so the next screen opens at the same place and size.
+        AddHandler oForm3.Load, Sub(a, b)
+                                    oForm3.Bounds = Bounds
+                                End Sub
+        Me.Dispose()
+
+        Dim result As DialogResult = oForm3.ShowDialog()
+
+    End Sub
+
+End Class

@@ -1,0 +1,43 @@
+Imports System.IO
+Imports Newtonsoft.Json
+
+
+Module mainModule
+
+    Public oStartupOptions As StatupOptions
+    Public oInstall As Installation
+    Public oInstall2 As Installation2
+    Public oForm3 As AfterInstall
+    Public oNewregistration As Registration_New
+
+    Private Delegate Sub AppendOutputTextDelegate(ByVal text As String)
+
+    Private WithEvents MyProcess As Process
+
+    <STAThread>
+    Sub Main()
+        Dim Li As New Intro
+        ' Bounds is a Rectangle structure, so this copy stays usable after Li is released.
+        Dim ScPosition = Li.Bounds 'Then assign the position of the splash screen
+
+        Li.ShowDialog() 'Show the splash screen
+        Li = Nothing 'Remove the reference of splash screen
+
+        Dim sIntallPackagePath As String = Path.GetDirectoryName(Application.ExecutablePath)
+
+        ' Under a debugger, use the fixed development package folder instead of the executable's
+        ' folder.
+        If System.Diagnostics.Debugger.IsAttached = True Then
+            sIntallPackagePath = "D:\Published\installpackage"
+        Else
+        End If
+
+        oStartupOptions = New StatupOptions
+        ' Applied on Load so the options window opens at the splash screen's place and size.
+        AddHandler oStartupOptions.Load, Sub()
+                                             oStartupOptions.Bounds = ScPosition
+                                         End Sub
+        oStartupOptions.ShowDialog(Li)
+
+    End Sub
+End Module
