@@ -174,7 +174,7 @@ Public Class AfterInstall
         oForm3.Dispose()
         Dim Response As MsgBoxResult = MsgBox("Company settings have been saved." & vbCr & vbCr & "Enter registeration details now?", vbYesNo)
         If Response = MsgBoxResult.Yes Then
-            oNewregistration = New Registration_New
+            oNewregistration = New registration
             ' The registration form takes this form's bounds, so it opens at the same position and
             ' size.
             AddHandler oNewregistration.Load, Sub()

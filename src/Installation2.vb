@@ -90,7 +90,7 @@ Public Class Installation2
         AddHandler oForm3.Load, Sub(a, b)
                                     oForm3.Bounds = Bounds
                                 End Sub
-        Me.Dispose()
+        Me.Close()
 
         Dim result As DialogResult = oForm3.ShowDialog()
 

@@ -30,7 +30,7 @@ Public Class registration
             Dim span As TimeSpan
             Dim iDays As Double
 
-            span = (cexpdate - expdate)
+            span = (cexpdate - Date.Today)
             iDays = span.TotalDays
             reg_daysremaining.Text = iDays
             reg_expdate.Text = cexpdate

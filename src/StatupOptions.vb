@@ -41,20 +41,22 @@ Public Class StatupOptions
             install_windows.Checked = False
             posfound = True
         End If
-        ' This targets the local default instance with Windows authentication. found becomes True
-        ' only if the settings table has at least one row, so an empty table leaves the database
-        ' ticked.
-        Dim senc As New SqlConnection("Initial Catalog=EasyPOS;Data Source=localhost;Integrated Security=SSPI;")
+        ' found becomes True only if the settings table has at least one row, so an empty table
+        ' leaves the database ticked. A database that cannot be opened or read counts as not found.
+        Dim senc As New SqlConnection("Server=localhost\SQLEXPRESS;Database=EasyPOS;UID=sa;PWD=YOUR_PASSWORD;")
         senc.Close()
         Dim cmd As SqlCommand
         Dim reader As SqlDataReader
         cmd = senc.CreateCommand
         cmd.CommandText = "SELECT * From settings"
-        senc.Open()
-        reader = cmd.ExecuteReader
-        While reader.Read
-            found = True
-        End While
+        Try
+            senc.Open()
+            reader = cmd.ExecuteReader
+            While reader.Read
+                found = True
+            End While
+        Catch
+        End Try
         If found Then
             installed_database.Visible = True
             install_database.Checked = False

@@ -8,7 +8,7 @@ Module mainModule
     Public oInstall As Installation
     Public oInstall2 As Installation2
     Public oForm3 As AfterInstall
-    Public oNewregistration As Registration_New
+    Public oNewregistration As Form
 
     Private Delegate Sub AppendOutputTextDelegate(ByVal text As String)
 
