@@ -42,7 +42,8 @@ Public Class StatupOptions
             posfound = True
         End If
         ' found becomes True only if the settings table has at least one row, so an empty table
-        ' leaves the database ticked. A database that cannot be opened or read counts as not found.
+        ' leaves the database ticked. A database that cannot be opened or read counts as not found,
+        ' and its pool is cleared so that the install opens the database it creates afresh.
         Dim senc As New SqlConnection("Server=localhost\SQLEXPRESS;Database=EasyPOS;UID=sa;PWD=YOUR_PASSWORD;")
         senc.Close()
         Dim cmd As SqlCommand
@@ -56,6 +57,7 @@ Public Class StatupOptions
                 found = True
             End While
         Catch
+            SqlConnection.ClearPool(senc)
         End Try
         If found Then
             installed_database.Visible = True

@@ -137,7 +137,7 @@ Module Server
         Dim inner As Byte = If(rpc, &HFF, &HFD)
         Dim affected = -1
         Try
-            Using conn As New SqliteConnection("Data Source=" & DatabaseFile(database))
+            Using conn As New SqliteConnection("Data Source=" & DatabaseFile(database) & ";FailIfMissing=True")
                 conn.Open()
                 Using cmd As New SqliteCommand(sql, conn)
                     For Each p In parameters
