@@ -14,7 +14,7 @@ Public Class DatabaseTests
         If Found("settings") Then script.Answer("Yes")
         script.Answer("OK")
         between(script).On(Of StatupOptions)(Sub(p) p.Close())
-        script.Run(Sub() Call New StatupOptions().ShowDialog())
+        script.Run(Shown(New StatupOptions()))
         Return script
     End Function
 
@@ -79,7 +79,7 @@ Public Class DatabaseTests
             Answer("OK").
             Answer("OK").
             Answer("Yes").
-            Run(Sub() Call New StatupOptions().ShowDialog())
+            Run(Shown(New StatupOptions()))
     End Sub
 
     <Fact>
@@ -111,7 +111,7 @@ Public Class DatabaseTests
             Answer("OK").
             On(Of AfterInstall)(fill).
             Answer("No")
-        script.Run(Sub() oForm3.ShowDialog())
+        script.Run(Shown(oForm3))
         Assert.Equal("Please enter a Company Name", script.Messages(0))
         Assert.Contains("Enter registeration details now?", script.Messages(1))
         Dim row = Query("SELECT CompanyName, TaxPercent, Country, CompanyAddress, postcode, CompanyPhone, CompanyEmail, CompanyWebsite, currency, " &
@@ -123,7 +123,7 @@ Public Class DatabaseTests
 
         Query("UPDATE settings SET instdate = '2026-01-01', expdate = '2026-01-14'")
         oForm3 = New AfterInstall()
-        Call New Script().On(Of AfterInstall)(fill).Answer("No").Run(Sub() oForm3.ShowDialog())
+        Call New Script().On(Of AfterInstall)(fill).Answer("No").Run(Shown(oForm3))
         Assert.Equal({New Date(2026, 1, 1), New Date(2026, 1, 14)}, Query("SELECT instdate, expdate FROM settings").Single())
     End Sub
 
@@ -132,25 +132,25 @@ Public Class DatabaseTests
         If InChild() IsNot Nothing Then Return
         StartServer()
         FreshDatabase()
-        Dim shown As New List(Of String)
+        Dim seen As New List(Of String)
         Dim show = Function(expiry As Date, steps As Func(Of Script, Script)) As Script
-                       Query("UPDATE settings SET expid = 'TRIAL1', instdate = '" & Today & "', expdate = '" & expiry.ToString("yyyy-MM-dd") & "'")
-                       Dim script = steps(New Script().On(Of registration)(Sub(f) shown.AddRange({f.reg_accounttype.Text, f.reg_daysremaining.Text, f.reg_id.Text})))
-                       script.Run(Sub() Call New registration().ShowDialog())
+                       Query("UPDATE settings SET expid = 'TRIAL1', instdate = @p0, expdate = @p1", Today, expiry.ToString("yyyy-MM-dd"))
+                       Dim script = steps(New Script().On(Of registration)(Sub(f) seen.AddRange({f.reg_accounttype.Text, f.reg_daysremaining.Text, f.reg_id.Text})))
+                       script.Run(Shown(New registration()))
                        Return script
                    End Function
         Dim trial = show(Date.Today.AddDays(13), Function(s) s.On(Of registration)(Sub(f) f.reg_continue.PerformClick()).Answer("OK"))
-        Assert.Equal({"Trial", "13", "TRIAL1"}, shown)
+        Assert.Equal({"Trial", "13", "TRIAL1"}, seen)
         Assert.Equal({"POSitron is now ready to use."}, trial.Messages)
 
-        shown.Clear()
+        seen.Clear()
         Dim wrong = show(Date.Today.AddDays(-1), Function(s) s.On(Of registration)(Sub(f)
                                                                                        f.reg_pwd.Text = "0000"
                                                                                        f.reg_submit.PerformClick()
                                                                                    End Sub).
                                                          Answer("OK").
                                                          On(Of registration)(Sub(f) f.Close()))
-        Assert.Equal({"Expired", "-1", "TRIAL1"}, shown)
+        Assert.Equal({"Expired", "-1", "TRIAL1"}, seen)
         Assert.Equal({"Incorrect!:  Please try again."}, wrong.Messages)
         Assert.Equal({Date.Today.AddDays(-1), 0D}, Query("SELECT expdate, regnumber FROM settings").Single())
     End Sub
@@ -161,6 +161,6 @@ Public Class DatabaseTests
     Public Sub ContactDetails_BackCloses()
         If InChild() IsNot Nothing Then Return
         Call New Script().On(Of Newregistration)(Sub(f) f.reg_back.PerformClick()).
-            Run(Sub() Call New Newregistration().ShowDialog())
+            Run(Shown(New Newregistration()))
     End Sub
 End Class

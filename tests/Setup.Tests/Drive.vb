@@ -170,11 +170,16 @@ Friend Module Hosts
         If exists Then Process.Start(New ProcessStartInfo(Path.Combine(Media, "install2.bat")) With {.UseShellExecute = False}).WaitForExit()
     End Sub
 
-    Public Function Query(sql As String) As List(Of Object())
+    ''' <summary>Runs SQL through the stand-in as the program does; values go in as @p0, @p1...</summary>
+    Public Function Query(sql As String, ParamArray values As Object()) As List(Of Object())
         Dim rows As New List(Of Object())
         Using conn As New SqlConnection(Database)
             conn.Open()
-            Using reader = New SqlCommand(sql, conn).ExecuteReader()
+            Dim command As New SqlCommand(sql, conn)
+            For i = 0 To values.Length - 1
+                command.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Using reader = command.ExecuteReader()
                 While reader.Read()
                     Dim row(reader.FieldCount - 1) As Object
                     reader.GetValues(row)
@@ -183,6 +188,15 @@ Friend Module Hosts
             End Using
         End Using
         Return rows
+    End Function
+
+    ''' <summary>Shows the form modally, then disposes of it (Mono fails finalizing a form left undisposed).</summary>
+    Public Function Shown(form As Form) As Action
+        Return Sub()
+                   Using form
+                       form.ShowDialog()
+                   End Using
+               End Sub
     End Function
 
     Public Function Logged() As String

@@ -5,7 +5,7 @@ Public Class PickerTests
     Const Key As String = "SOFTWARE\Zennetor\POSitron"
 
     Private Shared Function Picker(script As Script) As Script
-        script.Run(Sub() Call New StatupOptions().ShowDialog())
+        script.Run(Shown(New StatupOptions()))
         Return script
     End Function
 
@@ -87,7 +87,7 @@ Public Class PickerTests
         If InChild() IsNot Nothing Then Return
         ClearRegistry()
         File.Delete(Log)
-        Dim shown = False
+        Dim labelShown = False
         Dim script = Picker(New Script().On(Of StatupOptions)(Sub(p)
                                                                   Tick(p, False, False, True)
                                                                   p.installbutton.PerformClick()
@@ -96,11 +96,11 @@ Public Class PickerTests
                             Answer("OK").
                             Answer("No").
                             On(Of StatupOptions)(Sub(p)
-                                                     shown = p.installed_web.Visible
+                                                     labelShown = p.installed_web.Visible
                                                      p.Close()
                                                  End Sub))
         Assert.Equal("'Web Shop' install complete.", script.Messages(0))
-        Assert.True(shown)
+        Assert.True(labelShown)
         Assert.Equal("c:\Webshop", Registry.CurrentUser.OpenSubKey(Key).GetValue("webloc"))
         Dim lines = Logged().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Assert.Equal(2, lines.Length)
@@ -138,17 +138,17 @@ Public Class PickerTests
         If InChild() IsNot Nothing Then Return
         ClearRegistry()
         File.Delete(Log)
-        Dim shown = False
+        Dim labelShown = False
         Dim script = Picker(New Script().On(Of StatupOptions)(Sub(p)
                                                                   Tick(p, False, True, False)
                                                                   p.installbutton.PerformClick()
                                                               End Sub).
                             Answer("No").
                             On(Of StatupOptions)(Sub(p)
-                                                     shown = p.installed_windows.Visible
+                                                     labelShown = p.installed_windows.Visible
                                                      p.Close()
                                                  End Sub))
-        Assert.True(shown)
+        Assert.True(labelShown)
         Assert.StartsWith("setup.exe", Logged())
         Assert.Contains("Exit Installer?", script.Messages(0))
     End Sub
