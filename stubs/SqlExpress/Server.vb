@@ -67,7 +67,7 @@ Module Server
         Loop
     End Function
 
-    ' SQL Browser: 0x03 (all instances) or 0x04 + instance name (one instance) in, 0x05 + length +
+    ' SQL Browser: 0x04 + instance name in, 0x05 + length +
     ' "ServerName;...;InstanceName;...;tcp;PORT;;" out.
     Sub AnswerBrowser(port As Integer)
         Dim udp As New UdpClient(New IPEndPoint(IPAddress.Loopback, 1434))
@@ -77,7 +77,7 @@ Module Server
             Dim from As New IPEndPoint(IPAddress.Any, 0)
             Dim request = udp.Receive(from)
             Dim asked = Encoding.ASCII.GetString(request, 1, Math.Max(0, request.Length - 1)).TrimEnd(Chr(0))
-            If request(0) = 3 OrElse (request(0) = 4 AndAlso asked.Equals(Instance, StringComparison.OrdinalIgnoreCase)) Then
+            If request(0) = 4 AndAlso asked.Equals(Instance, StringComparison.OrdinalIgnoreCase) Then
                 Dim reply As New List(Of Byte) From {5, CByte(answer.Length And &HFF), CByte(answer.Length >> 8)}
                 reply.AddRange(answer)
                 udp.Send(reply.ToArray(), reply.Count, from)
@@ -116,8 +116,6 @@ Module Server
                             Dim sql As String = Nothing
                             Dim parameters = ReadRpc(message, sql)
                             Run(reply, database, sql, parameters, True)
-                        Case &H6 ' attention
-                            AddDone(reply, &HFD, &H20, 0)
                         Case Else
                             Exit Do
                     End Select
@@ -242,7 +240,7 @@ Module Server
             Dim type = message(pos)
             Dim value As Object = DBNull.Value
             Select Case type
-                Case &HE7, &HEF
+                Case &HE7
                     Dim maxLength = BitConverter.ToUInt16(message, pos + 1)
                     pos += 8
                     If maxLength = &HFFFF Then
@@ -271,7 +269,6 @@ Module Server
                     Dim length = message(pos + 2)
                     pos += 3
                     If length = 4 Then value = BitConverter.ToInt32(message, pos)
-                    If length = 8 Then value = BitConverter.ToInt64(message, pos)
                     pos += length
                 Case Else
                     Throw New IOException("parameter type " & type & " is not served")
