@@ -99,7 +99,7 @@ Public Class AfterInstall
 
         DB = New SqlClient.SqlConnection
         DS = New DataSet
-        DB.ConnectionString = "Server=localhost\SQLEXPRESS;Database=EasyPOS;UID=sa;PWD=YOUR_PASSWORD;"
+        DB.ConnectionString = ConfigurationManager.ConnectionStrings("EasyPOS").ConnectionString
 
         DB.Open()
         DA = New SqlDataAdapter(STRcmdupd, DB)
@@ -182,7 +182,7 @@ Public Class AfterInstall
                                               End Sub
             oNewregistration.ShowDialog()
             Exit Sub
-        ElseIf Response = MsgBoxResult.Cancel Then
+        ElseIf Response = MsgBoxResult.No Then
             MsgBox("POSitron is now ready to use.")
 
         End If

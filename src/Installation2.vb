@@ -41,15 +41,21 @@ Public Class Installation2
         End If
 
         Dim DBExists = False
-        Dim conn As New SqlClient.SqlConnection("Server=localhost\SQLEXPRESS;Database=EasyPOS;UID=sa;PWD=YOUR_PASSWORD;")
-        conn.Open()
+        Dim conn As New SqlClient.SqlConnection(ConfigurationManager.ConnectionStrings("EasyPOS").ConnectionString)
         Dim myCommand As New SqlClient.SqlCommand("select * from Inventory", conn)
-        Dim myReader = myCommand.ExecuteReader
-        ' One Inventory row counts as an existing database; an empty table does not.
-        While myReader.Read()
-            DBExists = True
-        End While
-        myReader.Close()
+        Dim myReader As SqlClient.SqlDataReader
+        ' One Inventory row counts as an existing database; an empty table does not, nor does a
+        ' database that cannot be opened yet, whose pool is cleared for the next screen.
+        Try
+            conn.Open()
+            myReader = myCommand.ExecuteReader
+            While myReader.Read()
+                DBExists = True
+            End While
+            myReader.Close()
+        Catch ex As SqlClient.SqlException
+            SqlClient.SqlConnection.ClearPool(conn)
+        End Try
         conn.Close()
 
         If DBExists Then
@@ -57,10 +63,12 @@ Public Class Installation2
             ' Yes clears the flag so the setup script below runs.
             If answer = MsgBoxResult.Yes Then
                 DBExists = False
-                conn = New SqlClient.SqlConnection("Server=localhost\SQLEXPRESS;Database=EasyPOS;UID=sa;PWD=YOUR_PASSWORD;")
+                conn = New SqlClient.SqlConnection(ConfigurationManager.ConnectionStrings("EasyPOS").ConnectionString)
                 conn.Open()
                 myCommand = New SqlClient.SqlCommand("select * from Inventory", conn)
                 myReader = myCommand.ExecuteReader
+                myReader.Close()
+                conn.Close()
             Else
                 DBExists = True
             End If
@@ -78,6 +86,8 @@ Public Class Installation2
             myProcessInfo.RedirectStandardOutput = True
             myProcessInfo.RedirectStandardError = True
             installProcess = Process.Start(myProcessInfo)
+            installProcess.BeginOutputReadLine()
+            installProcess.BeginErrorReadLine()
             waitDialog.Show()
             ' Blocks this method until the batch file exits; the wait dialog stays open meanwhile.
             installProcess.WaitForExit()

@@ -31,6 +31,7 @@ Public Class StatupOptions
             install_web.Checked = False
             webfound = True
         End If
+        rk = Registry.CurrentUser.OpenSubKey("SOFTWARE\Zennetor\POSitron", True)
         Try
             rk = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\Zennetor\POSitron", True).GetValue("posloc")
         Catch
@@ -44,7 +45,7 @@ Public Class StatupOptions
         ' found becomes True only if the settings table has at least one row, so an empty table
         ' leaves the database ticked. A database that cannot be opened or read counts as not found,
         ' and its pool is cleared so that the install opens the database it creates afresh.
-        Dim senc As New SqlConnection("Server=localhost\SQLEXPRESS;Database=EasyPOS;UID=sa;PWD=YOUR_PASSWORD;")
+        Dim senc As New SqlConnection(ConfigurationManager.ConnectionStrings("EasyPOS").ConnectionString)
         senc.Close()
         Dim cmd As SqlCommand
         Dim reader As SqlDataReader
@@ -56,6 +57,8 @@ Public Class StatupOptions
             While reader.Read
                 found = True
             End While
+            reader.Close()
+            senc.Close()
         Catch
             SqlConnection.ClearPool(senc)
         End Try
@@ -152,11 +155,11 @@ Public Class StatupOptions
                 With p.StartInfo
                     p.StartInfo.Verb = "runas"
                     .FileName = copydir & "\POSitron Windows\setup.exe"
-                    .UseShellExecute = False
+                    .UseShellExecute = True
                     .CreateNoWindow = True
-                    .RedirectStandardInput = True
-                    .RedirectStandardOutput = True
-                    .RedirectStandardError = True
+                    .RedirectStandardInput = False
+                    .RedirectStandardOutput = False
+                    .RedirectStandardError = False
                 End With
                 p.Start()
                 p.WaitForExit()

@@ -36,13 +36,21 @@ Public Class DatabaseTests
         If InChild() IsNot Nothing Then Return
         StartServer()
         FreshDatabase(exists:=False)
+        ' The database script prints more than a pipe holds, as a long sqlcmd run does.
+        Dim chatty = Path.Combine(Media, "install2.bat"), original = File.ReadAllText(chatty)
+        File.WriteAllText(chatty, original.Replace(vbLf & "exec ", vbLf & "seq 100000" & vbLf & "exec "))
         Dim created = False, label = False
-        Dim script = InstallDatabase(Function(s) s.On(Of AfterInstall)(Sub(f)
-                                                                          created = Found("settings")
-                                                                          f.Close()
-                                                                      End Sub).
-                                                  Answer("No").
-                                                  On(Of StatupOptions)(Sub(p) label = p.installed_database.Visible))
+        Dim script As Script
+        Try
+            script = InstallDatabase(Function(s) s.On(Of AfterInstall)(Sub(f)
+                                                                              created = Found("settings")
+                                                                              f.Close()
+                                                                          End Sub).
+                                                      Answer("No").
+                                                      On(Of StatupOptions)(Sub(p) label = p.installed_database.Visible))
+        Finally
+            File.WriteAllText(chatty, original)
+        End Try
         Assert.True(created)
         Assert.True(label)
         Assert.Contains("Exit Installer?", script.Messages.Last())
@@ -110,7 +118,8 @@ Public Class DatabaseTests
         Dim script = New Script().On(Of AfterInstall)(Sub(f) MouseClick(f.afterinstall_accept)).
             Answer("OK").
             On(Of AfterInstall)(fill).
-            Answer("No")
+            Answer("No").
+            Answer("OK")
         script.Run(Shown(oForm3))
         Assert.Equal("Please enter a Company Name", script.Messages(0))
         Assert.Contains("Enter registeration details now?", script.Messages(1))
@@ -123,7 +132,7 @@ Public Class DatabaseTests
 
         Query("UPDATE settings SET instdate = '2026-01-01', expdate = '2026-01-14'")
         oForm3 = New AfterInstall()
-        Call New Script().On(Of AfterInstall)(fill).Answer("No").Run(Shown(oForm3))
+        Call New Script().On(Of AfterInstall)(fill).Answer("No").Answer("OK").Run(Shown(oForm3))
         Assert.Equal({New Date(2026, 1, 1), New Date(2026, 1, 14)}, Query("SELECT instdate, expdate FROM settings").Single())
     End Sub
 

@@ -35,22 +35,21 @@ Public Class PickerTests
         ClearRegistry()
         StartServer()
         FreshDatabase(exists:=False)
-        Dim before As Boolean() = Nothing, after As Boolean() = Nothing
-        Dim look = Function(p As StatupOptions) {p.installed_database.Visible, p.installed_windows.Visible, p.installed_web.Visible,
-                                                 p.install_database.Checked, p.install_windows.Checked}
-        Picker(New Script().On(Of StatupOptions)(Sub(p)
-                                                     before = look(p)
-                                                     p.Close()
-                                                 End Sub))
-        Registry.CurrentUser.CreateSubKey(Key).SetValue("webloc", "c:\Webshop")
+        Dim seen As New List(Of Boolean())
+        Dim look = Sub() Picker(New Script().On(Of StatupOptions)(Sub(p)
+                                                                      seen.Add({p.installed_database.Visible, p.installed_windows.Visible, p.installed_web.Visible,
+                                                                                p.install_database.Checked, p.install_windows.Checked})
+                                                                      p.Close()
+                                                                  End Sub))
+        look()
         Registry.CurrentUser.CreateSubKey(Key).SetValue("posloc", "c:\POSitron")
+        look()
+        Registry.CurrentUser.CreateSubKey(Key).SetValue("webloc", "c:\Webshop")
         FreshDatabase()
-        Picker(New Script().On(Of StatupOptions)(Sub(p)
-                                                     after = look(p)
-                                                     p.Close()
-                                                 End Sub))
-        Assert.Equal({False, False, False, True, True}, before)
-        Assert.Equal({True, True, True, False, False}, after)
+        look()
+        Assert.Equal({False, False, False, True, True}, seen(0))
+        Assert.Equal({False, True, False, True, False}, seen(1))
+        Assert.Equal({True, True, True, False, False}, seen(2))
     End Sub
 
     <Fact>
