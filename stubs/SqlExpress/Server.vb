@@ -5,7 +5,6 @@
 ' and int parameters) and runs the SQL it receives on one SQLite file per database.
 '   mono SqlExpress.exe                        serve until stopped
 '   mono SqlExpress.exe -d NAME -i FILE.sql    run a script on database NAME, creating it
-'   mono SqlExpress.exe -d NAME -Q "SQL"       run SQL on database NAME, which must exist
 ' The data folder is the SQLEXPRESS_DATA environment variable, else "data" beside this program.
 Imports Mono.Data.Sqlite
 
@@ -24,23 +23,17 @@ Module Server
     End Function
 
     Function Main(args As String()) As Integer
-        Dim database = "", script = "", query = ""
+        Dim database = "", script = ""
         For i = 0 To args.Length - 2
             If args(i) = "-d" Then database = args(i + 1)
             If args(i) = "-i" Then script = args(i + 1)
-            If args(i) = "-Q" Then query = args(i + 1)
         Next
-        If script <> "" OrElse query <> "" Then
+        If script <> "" Then
             Try
-                If query = "" Then
-                    Directory.CreateDirectory(DataFolder())
-                    query = File.ReadAllText(script)
-                ElseIf Not File.Exists(DatabaseFile(database)) Then
-                    Throw New IOException("Cannot open database """ & database & """.")
-                End If
+                Directory.CreateDirectory(DataFolder())
                 Using conn As New SqliteConnection("Data Source=" & DatabaseFile(database))
                     conn.Open()
-                    Using cmd As New SqliteCommand(query, conn)
+                    Using cmd As New SqliteCommand(File.ReadAllText(script), conn)
                         cmd.ExecuteNonQuery()
                     End Using
                 End Using
@@ -48,7 +41,7 @@ Module Server
                 Console.Error.WriteLine("sqlcmd: " & ex.Message)
                 Return 1
             End Try
-            Console.WriteLine("sqlcmd: ran " & If(script <> "", script, query) & " on " & database)
+            Console.WriteLine("sqlcmd: ran " & script & " on " & database)
             Return 0
         End If
 
