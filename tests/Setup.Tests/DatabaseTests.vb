@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>The master database install, company setup, registration and contact details (jobs 5-8).</summary>
+''' <summary>The master database install, company setup, registration and contact details.</summary>
 Public Class DatabaseTests
     Private Shared ReadOnly Today As String = Date.Today.ToString("yyyy-MM-dd")
 
@@ -165,7 +165,7 @@ Public Class DatabaseTests
     End Sub
 
     ' The links start mailto: and web addresses by shell execute, which Mono 6.8 does not hand
-    ' to xdg-open (see issue 4); what runs here is Back.
+    ' to xdg-open; what runs here is Back.
     <Fact>
     Public Sub ContactDetails_BackCloses()
         If InChild() IsNot Nothing Then Return

@@ -1,6 +1,6 @@
 Imports Microsoft.Win32
 
-''' <summary>Start, the component picker and the installs it runs itself (jobs 1-4, 9-11).</summary>
+''' <summary>Start, the component picker and the installs it runs itself.</summary>
 Public Class PickerTests
     Const Key As String = "SOFTWARE\Zennetor\POSitron"
 
