@@ -171,7 +171,7 @@ Public Class AfterInstall
         ' ExecuteReader is used only to run the UPDATE; the reader is not read.
         reader = cmd.ExecuteReader()
         connect.Close()
-        oForm3.Close()
+        oAfterInstall.Close()
         Dim Response As MsgBoxResult = MsgBox("Company settings have been saved." & vbCr & vbCr & "Enter registeration details now?", vbYesNo)
         If Response = MsgBoxResult.Yes Then
             oNewregistration = New registration

@@ -94,15 +94,15 @@ Public Class Installation2
             waitDialog.Dispose()
         End If
 
-        'makes sure form3 bounds set to form bounds
-        oForm3 = New AfterInstall()
+        'makes sure AfterInstall's bounds are set to this form's bounds
+        oAfterInstall = New AfterInstall()
         ' Copies this form's bounds so the next screen opens at the same place and size.
-        AddHandler oForm3.Load, Sub(a, b)
-                                    oForm3.Bounds = Bounds
-                                End Sub
+        AddHandler oAfterInstall.Load, Sub(a, b)
+                                           oAfterInstall.Bounds = Bounds
+                                       End Sub
         Me.Close()
 
-        Dim result As DialogResult = oForm3.ShowDialog()
+        Dim result As DialogResult = oAfterInstall.ShowDialog()
 
     End Sub
 

@@ -7,7 +7,7 @@ Module mainModule
     Public oStartupOptions As StatupOptions
     Public oInstall As Installation
     Public oInstall2 As Installation2
-    Public oForm3 As AfterInstall
+    Public oAfterInstall As AfterInstall
     Public oNewregistration As Form
 
     Private Delegate Sub AppendOutputTextDelegate(ByVal text As String)

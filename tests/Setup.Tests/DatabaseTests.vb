@@ -114,13 +114,13 @@ Public Class DatabaseTests
                        f.settings_taxnumber.Text = ""
                        MouseClick(f.afterinstall_accept)
                    End Sub
-        oForm3 = New AfterInstall()
+        oAfterInstall = New AfterInstall()
         Dim script = New Script().On(Of AfterInstall)(Sub(f) MouseClick(f.afterinstall_accept)).
             Answer("OK").
             On(Of AfterInstall)(fill).
             Answer("No").
             Answer("OK")
-        script.Run(Shown(oForm3))
+        script.Run(Shown(oAfterInstall))
         Assert.Equal("Please enter a Company Name", script.Messages(0))
         Assert.Contains("Enter registeration details now?", script.Messages(1))
         Dim row = Query("SELECT CompanyName, TaxPercent, Country, CompanyAddress, postcode, CompanyPhone, CompanyEmail, CompanyWebsite, currency, " &
@@ -131,8 +131,8 @@ Public Class DatabaseTests
         Assert.Equal({Date.Today, Date.Today.AddDays(13)}, dates)
 
         Query("UPDATE settings SET instdate = '2026-01-01', expdate = '2026-01-14'")
-        oForm3 = New AfterInstall()
-        Call New Script().On(Of AfterInstall)(fill).Answer("No").Answer("OK").Run(Shown(oForm3))
+        oAfterInstall = New AfterInstall()
+        Call New Script().On(Of AfterInstall)(fill).Answer("No").Answer("OK").Run(Shown(oAfterInstall))
         Assert.Equal({New Date(2026, 1, 1), New Date(2026, 1, 14)}, Query("SELECT instdate, expdate FROM settings").Single())
     End Sub
 
