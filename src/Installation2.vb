@@ -4,7 +4,7 @@ Public Class Installation2
 
     Private Delegate Sub AppendOutputTextDelegate(ByVal [text] As String)
     Private WithEvents MyProcess As Process
-    Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Installation2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Script folder is a fixed path under the debugger, else the media folder beside the
         ' executable.

@@ -1,6 +1,6 @@
 Public Class Newregistration
 
-    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles newreg_emai.LinkClicked
+    Private Sub newreg_emai_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles newreg_emai.LinkClicked
         ' The label's Text is the address itself, so editing the shown text also changes where
         ' mail goes.
         System.Diagnostics.Process.Start("mailto:" & newreg_emai.Text)

@@ -60,11 +60,11 @@ Public Class registration
 
     End Sub
 
-    Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles reg_accounttype.TextChanged
+    Private Sub reg_accounttype_TextChanged(sender As Object, e As EventArgs) Handles reg_accounttype.TextChanged
 
     End Sub
 
-    Private Sub TextBox10_TextChanged(sender As Object, e As EventArgs) Handles reg_instdate.TextChanged
+    Private Sub reg_instdate_TextChanged(sender As Object, e As EventArgs) Handles reg_instdate.TextChanged
 
     End Sub
 
