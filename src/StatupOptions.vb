@@ -45,22 +45,22 @@ Public Class StatupOptions
         ' found becomes True only if the settings table has at least one row, so an empty table
         ' leaves the database ticked. A database that cannot be opened or read counts as not found,
         ' and its pool is cleared so that the install opens the database it creates afresh.
-        Dim senc As New SqlConnection(ConfigurationManager.ConnectionStrings("EasyPOS").ConnectionString)
-        senc.Close()
+        Dim conn As New SqlConnection(ConfigurationManager.ConnectionStrings("EasyPOS").ConnectionString)
+        conn.Close()
         Dim cmd As SqlCommand
         Dim reader As SqlDataReader
-        cmd = senc.CreateCommand
+        cmd = conn.CreateCommand
         cmd.CommandText = "SELECT * From settings"
         Try
-            senc.Open()
+            conn.Open()
             reader = cmd.ExecuteReader
             While reader.Read
                 found = True
             End While
             reader.Close()
-            senc.Close()
+            conn.Close()
         Catch
-            SqlConnection.ClearPool(senc)
+            SqlConnection.ClearPool(conn)
         End Try
         If found Then
             installed_database.Visible = True

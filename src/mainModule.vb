@@ -16,12 +16,12 @@ Module mainModule
 
     <STAThread>
     Sub Main()
-        Dim Li As New Intro
-        ' Bounds is a Rectangle structure, so this copy stays usable after Li is released.
-        Dim ScPosition = Li.Bounds 'Then assign the position of the splash screen
+        Dim splash As New Intro
+        ' Bounds is a Rectangle structure, so this copy stays usable after splash is released.
+        Dim ScPosition = splash.Bounds 'Then assign the position of the splash screen
 
-        Li.ShowDialog() 'Show the splash screen
-        Li = Nothing 'Remove the reference of splash screen
+        splash.ShowDialog() 'Show the splash screen
+        splash = Nothing 'Remove the reference of splash screen
 
         Dim sIntallPackagePath As String = Path.GetDirectoryName(Application.ExecutablePath)
 
@@ -37,7 +37,7 @@ Module mainModule
         AddHandler oStartupOptions.Load, Sub()
                                              oStartupOptions.Bounds = ScPosition
                                          End Sub
-        oStartupOptions.ShowDialog(Li)
+        oStartupOptions.ShowDialog(splash)
 
     End Sub
 End Module
