@@ -45,24 +45,24 @@ Public Class AfterInstall
         Dim creditcardmethod As String
         Dim postcode As String
         Dim taxnumber As String
-        companyname = settings_CompanyName.Text.ToString
+        companyname = settings_CompanyName.Text
         ' The spinner limits this value to 0–27, with 15 as the default, so the conversion gets a
         ' number. It is sent to the database as text.
-        taxpercent = CType(settings_taxpercent.Text.ToString, Decimal)
-        companyaddress = settings_address.Text.ToString
-        country = settings_country.Text.ToString
-        currency = settings_currency.Text.ToString
-        etnwallett = settings_etnwallet.Text.ToString
-        paypalid = settings_paypal.Text.ToString
+        taxpercent = CType(settings_taxpercent.Text, Decimal)
+        companyaddress = settings_address.Text
+        country = settings_country.Text
+        currency = settings_currency.Text
+        etnwallett = settings_etnwallet.Text
+        paypalid = settings_paypal.Text
         applytaxtoall = If(settings_applytax.Checked = True, -1, 0)
-        CompanyEmail = settings_email.Text.ToString
-        floatphone = settings_phone.Text.ToString
-        companywebsite = settings_website.Text.ToString
+        CompanyEmail = settings_email.Text
+        floatphone = settings_phone.Text
+        companywebsite = settings_website.Text
         cryptoon = If(settings_enablecrypto.Checked = True, -1, 0)
         eftposon = If(settings_enableeftpos.Checked = True, -1, 0)
-        creditcardmethod = settings_creditcardmethod.Text.ToString
-        postcode = settings_postcode.Text.ToString
-        taxnumber = settings_taxnumber.Text.ToString
+        creditcardmethod = settings_creditcardmethod.Text
+        postcode = settings_postcode.Text
+        taxnumber = settings_taxnumber.Text
         ' An empty tax number is stored as "N/A" rather than as a blank.
         If taxnumber.Equals("") Then
             taxnumber = "N/A"
