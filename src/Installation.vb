@@ -31,7 +31,7 @@ Public Class Installation
                                    End Sub
         Me.Close()
 
-        Dim result As DialogResult = oInstall2.ShowDialog()
+        oInstall2.ShowDialog()
 
     End Sub
 

@@ -102,7 +102,7 @@ Public Class Installation2
                                        End Sub
         Me.Close()
 
-        Dim result As DialogResult = oAfterInstall.ShowDialog()
+        oAfterInstall.ShowDialog()
 
     End Sub
 

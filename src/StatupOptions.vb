@@ -100,7 +100,7 @@ Public Class StatupOptions
                 oInstall = New Installation()
                 ' The dialog takes this form's bounds so it covers the same area.
                 AddHandler oInstall.Load, Sub() oInstall.Bounds = Me.Bounds
-                Dim dr As DialogResult = oInstall.ShowDialog
+                oInstall.ShowDialog()
                 oInstall = Nothing
                 installed_database.Visible = True
             End If
