@@ -14,7 +14,7 @@ Public Class AfterInstall
     ''' <summary>
     ''' This runs on Load together with AfterInstall_Load and sets the default payment method.
     ''' </summary>
-    Private Sub ComboBoxExp_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub AfterInstall_LoadCreditCardMethod(sender As Object, e As EventArgs) Handles MyBase.Load
         settings_creditcardmethod.Text = "Manual"
     End Sub
 
